@@ -139,6 +139,7 @@ Partial Class Bubble
         Me.ClientSize = New System.Drawing.Size(112, 101)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "Bubble"
+        Me.ShowInTaskbar = False
         Me.Text = "Bubble"
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.ResumeLayout(False)

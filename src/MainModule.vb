@@ -118,12 +118,12 @@ Module MainModule
                 For Each dra In diar1
                     ' MP3 files held open elsewhere are skipped so that overwriting does not fail.
                     ' The rest are still copied.
-                    If IO.File.Exists(User_Profile_Path & "MP3\" & dra.ToString) Then
-                        If FileInUse(User_Profile_Path & "MP3\" & dra.ToString) Then
+                    If IO.File.Exists(User_Profile_Path & "MP3\" & dra.Name) Then
+                        If FileInUse(User_Profile_Path & "MP3\" & dra.Name) Then
                             Continue For
                         End If
                     End If
-                    IO.File.Copy(Application.StartupPath & "\MP3\" & dra.ToString, User_Profile_Path & "MP3\" & dra.ToString, True)
+                    IO.File.Copy(Application.StartupPath & "\MP3\" & dra.Name, User_Profile_Path & "MP3\" & dra.Name, True)
                 Next
             End If
         Catch ex As Exception
@@ -411,7 +411,7 @@ Module MainModule
     ''' Finds the prayer window holding the current time. It sets Prv_Salat_Time, Nxt_Salat_Time,
     ''' Nxt_i and Prv_i, and writes the two names into the labels passed in.
     ''' </summary>
-    Public Sub Next_Prayer(ByVal Lo As Integer, ByVal La As Integer, ByVal Tz As Integer, Prv_Prayer As Object, Next_Prayer As Object)
+    Public Sub Next_Prayer(ByVal Lo As Double, ByVal La As Double, ByVal Tz As Double, Prv_Prayer As Object, Next_Prayer As Object)
         Dim prayers As New PrayTime
         Dim sp1 As TimeSpan
         Dim sp2 As TimeSpan
@@ -431,7 +431,6 @@ Module MainModule
 
         Summer = Val(DoQuery("settings", " Where Name='Summer' ", "Value"))
         Tz = Val(Tz)
-        ' Tz is Integer, so the Double sum is rounded to a whole hour.
         Tz += Summer
 
         prayerTimesNext = prayers.getDatePrayerTimes(Today.Year, Today.Month, Today.Day, La, Lo, Tz)
