@@ -7,14 +7,18 @@
 ''' </summary>
 Module Profile
     Sub Fresh()
+        ' As in the program, My's forms come into being before CreateObject (SDF) makes Mono
+        ' look through the program's types, among them the location screen that can't load here.
+        Dim forms = prayer.My.MyProject.Forms
         User_Profile_Path = Path.Combine(Path.GetTempPath(), "salaty-tests-" & Guid.NewGuid().ToString("N")) & "\"
         Dim program As String = AppDomain.CurrentDomain.BaseDirectory
-        My.Computer.FileSystem.CreateDirectory(User_Profile_Path)
-        For Each item In {"salaty.sdf", "Prayer_Now.swf"}
-            File.Copy(Path.Combine(program, item), User_Profile_Path & item)
-        Next
         For Each folder In {"Athan_Phrases", "Bckgnds", "TXT", "MP3"}
-            My.Computer.FileSystem.CopyDirectory(Path.Combine(program, folder), User_Profile_Path & folder)
+            Directory.CreateDirectory(User_Profile_Path & folder)
+        Next
+        For Each item In {"salaty.sdf", "Prayer_Now.swf", "Athan_Phrases", "Bckgnds", "TXT", "MP3"}
+            For Each file In If(item.Contains("."), {Path.Combine(program, item)}, Directory.GetFiles(Path.Combine(program, item)))
+                IO.File.Copy(file, User_Profile_Path & file.Substring(program.Length))
+            Next
         Next
         SDF(False)
     End Sub
