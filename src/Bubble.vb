@@ -171,10 +171,10 @@ Public Class Bubble
     Private Sub NotifyIcon1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles NotifyIcon1.MouseDown
         NotifyIcon1.ContextMenuStrip = ContextMenuStrip1
         ' NotifyIcon's non-public ShowContextMenu is invoked through reflection so the strip opens
-        ' on any mouse button, not only on the right-click the icon handles itself. If that member
-        ' name is not found, GetMethod returns Nothing and Invoke throws.
+        ' on any mouse button, not only on the right-click the icon handles itself. Where that member
+        ' is not found (Mono), the icon opens the strip itself on a right click.
         Dim mi As MethodInfo = GetType(NotifyIcon).GetMethod("ShowContextMenu", BindingFlags.Instance Or BindingFlags.NonPublic)
-        mi.Invoke(NotifyIcon1, Nothing)
+        mi?.Invoke(NotifyIcon1, Nothing)
     End Sub
 
     Private Sub Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Close_Form.Click

@@ -11,7 +11,7 @@ if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:99
   pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x800x24 >/dev/null 2>&1 & sleep 2; }
 fi
-pgrep -x trayer >/dev/null || { trayer --edge top --align right --widthtype pixel --width 100 --heighttype pixel --height 24 >/dev/null 2>&1 & sleep 1; }
+pgrep -x trayer >/dev/null || { trayer --edge top --align left --widthtype pixel --width 100 --heighttype pixel --height 24 >/dev/null 2>&1 & sleep 1; }
 
 # Mono's registry: the user's start-up key a Windows machine always has, and the Flash player's
 # key as its installer writes it, here for the Flash stand-in.
