@@ -50,7 +50,7 @@ Public Class MsgBx_Form
         Do
             Span = dt_T - Now
             v = Span.ToString("hh\:mm\:ss")
-            Hide_Within_Lbl.Text = v
+            Invoke(Sub() Hide_Within_Lbl.Text = v)
             ' While paused, the deadline is moved to now plus the time left, so the countdown
             ' stays frozen. For example, with 2.5 minutes left it keeps resetting to Now + 2.5
             ' minutes until unchecked.
@@ -58,7 +58,7 @@ Public Class MsgBx_Form
                 a = Span.TotalMinutes
                 dt_T = Now.AddMinutes(a)
             Else
-                Hide_Within_Lbl.Refresh()
+                Invoke(Sub() Hide_Within_Lbl.Refresh())
                 ' The loop ends once one second or less remains, so the last value shown is about
                 ' 00:00:01.
                 If Span.TotalMilliseconds <= 1000 Then
@@ -82,6 +82,7 @@ Public Class MsgBx_Form
             ' When every quote has been seen, all are marked unseen so the cycle starts over.
             ExecuteQuery("Update Quotes SET seen = NULL ")
             Me.Close()
+            Exit Sub
         End If
         Dim message As String = DS.Tables("Quotes").Rows(0).Item("post_content")
         Dim id As String = DS.Tables("Quotes").Rows(0).Item("ID")

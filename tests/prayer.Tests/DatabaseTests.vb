@@ -44,4 +44,13 @@ Public Class DatabaseTests
         Build_Txts()
         Assert.Equal(5, File.ReadAllLines(User_Profile_Path & "TXT\Athan_intervals.txt").Count(Function(l) l <> ""))
     End Sub
+
+    <Fact>
+    Sub Fix_brings_the_first_settings_back()
+        ExecuteQuery("Update General_Settings SET Value='1' Where Name='First_Install'")
+        ExecuteQuery("Update General_Settings SET Value='3' Where Name='Athan_Design'")
+        Reset_SDF()
+        Assert.Equal("1", DoQuery("General_Settings", " Where Name='Athan_Design'", "Value"))
+        Assert.Equal("0", DoQuery("General_Settings", " Where Name='First_Install'", "Value"))
+    End Sub
 End Class
