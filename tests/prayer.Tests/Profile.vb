@@ -12,20 +12,25 @@ Module Profile
         If Threading.Thread.CurrentThread Is Ui Then Renew() Else OnUi(AddressOf Renew)
     End Sub
 
+    Private Placed As Boolean
+
     Private Sub Renew()
         ' As in the program, My's forms come into being before CreateObject (SDF) makes Mono
         ' look through the program's types, among them the location screen that can't load here.
         Dim forms = prayer.My.MyProject.Forms
         ' SDF copies from the program's folder, which for the tests is the test host's: the
-        ' program's files go there first, as the build puts them beside prayer.exe.
-        Dim program As String = Path.GetDirectoryName(GetType(Profile).Assembly.Location)
-        For Each item In {"salaty.sdf", "Prayer_Now.swf", "Athan_Phrases", "Bckgnds", "TXT", "MP3"}
-            If item.Contains(".") Then
-                IO.File.Copy(Path.Combine(program, item), Path.Combine(Application.StartupPath, item), True)
-            Else
-                My.Computer.FileSystem.CopyDirectory(Path.Combine(program, item), Path.Combine(Application.StartupPath, item), True)
-            End If
-        Next
+        ' program's files go there once, as the build puts them beside prayer.exe.
+        If Not Placed Then
+            Dim program As String = Path.GetDirectoryName(GetType(Profile).Assembly.Location)
+            For Each item In {"salaty.sdf", "Prayer_Now.swf", "Athan_Phrases", "Bckgnds", "TXT", "MP3"}
+                If item.Contains(".") Then
+                    IO.File.Copy(Path.Combine(program, item), Path.Combine(Application.StartupPath, item), True)
+                Else
+                    My.Computer.FileSystem.CopyDirectory(Path.Combine(program, item), Path.Combine(Application.StartupPath, item), True)
+                End If
+            Next
+            Placed = True
+        End If
         User_Profile_Path = Path.Combine(Path.GetTempPath(), "salaty-tests-" & Guid.NewGuid().ToString("N")) & "\"
         SDF(False)
     End Sub
