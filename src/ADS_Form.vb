@@ -25,11 +25,16 @@ Public Class ADS_Form
         Me.Close()
     End Sub
 
+    Private Sub ADS_Form_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Player.controls.stop()
+    End Sub
+
     Private Sub Details_Btn_Click(sender As Object, e As EventArgs) Handles Details_Btn.Click
         If Not IsNothing(Download_Url_TxtBx.Text) Then
-            ' Stripping the prefix first keeps it from being added twice.
-            Download_Url_TxtBx.Text = Replace(Download_Url_TxtBx.Text, "http://", "")
-            Process.Start("http://" & Trim(Download_Url_TxtBx.Text))
+            ' Stripping the prefix first, in any letter case, keeps it from being added twice. A
+            ' secure link keeps its own prefix.
+            Download_Url_TxtBx.Text = Replace(Download_Url_TxtBx.Text, "http://", "", Compare:=CompareMethod.Text)
+            Process.Start(If(Trim(Download_Url_TxtBx.Text).StartsWith("https://", StringComparison.OrdinalIgnoreCase), "", "http://") & Trim(Download_Url_TxtBx.Text))
         End If
 
     End Sub

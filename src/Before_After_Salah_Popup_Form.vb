@@ -37,6 +37,10 @@ Public Class Before_After_Salah_Popup_Form
 
     End Sub
 
+    Private Sub Before_After_Salah_Popup_Form_FormClosed(ByVal sender As System.Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Player.controls.stop()
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         ' The hidden check box picks the mode: checked counts up from the previous prayer,

@@ -64,7 +64,7 @@ Public Class Bubble
                 Program_Ver = System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString()
                 ' Any value other than 1 resets all settings, reapplies the startup entry and
                 ' opens the city page. The marker and the version are written even when the ping
-                ' fails. Any exception falls back to SDF(True).
+                ' or the location lookup fails or throws. Any other exception falls back to SDF(True).
                 If First_Installl <> 1 Then                 'open for first time or new version
                     ChecK_StartUP()
                     Reset_SDF()
@@ -75,11 +75,14 @@ Public Class Bubble
                     End If
                     Shw_Embd_Form(Settings_Location_Form, Main_Form)
                     Try
-                        If My.Computer.Network.Ping("www.appmaker.example") Then
+                        Try
+                            If My.Computer.Network.Ping("www.appmaker.example") Then
 
-                            Settings_Location_Form.City_Country_From_IP()
-                            Settings_Location_Form.Search()
-                        End If
+                                Settings_Location_Form.City_Country_From_IP()
+                                Settings_Location_Form.Search()
+                            End If
+                        Catch ex As Exception
+                        End Try
                         ExecuteQuery("Update General_Settings Set Value=1 Where Name ='First_Install'")
                         ExecuteQuery("Update General_Settings Set Value='" & Program_Ver & "' Where Name ='Current_Ver'")
                     Catch ex As Exception
@@ -301,6 +304,11 @@ Public Class Bubble
             End If
             Dim Leftttm_Nx As TimeSpan = Nxt_Salat_Time - Now
             Dim Elpased_Lst_Prayer As TimeSpan = Now - Prv_Salat_Time
+            ' The same two spans at the previous tick. The before and after popups below fire on
+            ' the first tick that has reached their threshold, the tick before being short of it,
+            ' so a late tick that skips the exact second still fires them once.
+            Dim Prv_Leftttm_Nx As TimeSpan = Nxt_Salat_Time - Prv_Time_Now
+            Dim Prv_Elpased_Lst_Prayer As TimeSpan = Prv_Time_Now - Prv_Salat_Time
             Dim Do3aa_left As TimeSpan = Show_Do3aa_At - Now
             Dim day_diff As TimeSpan = Nxt_Salat_Time.Date - Prv_Salat_Time.Date
             ' Index 6 is folded back. If the previous and next prayers fall on the same date, the
@@ -334,13 +342,6 @@ Public Class Bubble
                 BeforeNxt# = 300
                 AfterPrv# = 300
             End Try
-
-            ' Elapsed time is rounded to whole seconds and compared as text with the threshold, so
-            ' the before and after popups fire only on the tick whose rounded value matches
-            ' exactly.
-            Dim ms_prv_Str As String = Format(Elpased_Lst_Prayer.TotalSeconds, "0")
-
-            Dim ms_Nxt_Str As String = Format(Leftttm_Nx.TotalSeconds, "0")
 
             ' This branch is taken once the next prayer is within one second or already past. A
             ' positive remainder uses the alarm flag of Nxt_i, anything else uses the flag of
@@ -389,7 +390,7 @@ Public Class Bubble
                     Notifier_Form.Show()
                 End If
                 FlushMemory()
-            ElseIf ms_Nxt_Str = BeforeNxt# Then
+            ElseIf Leftttm_Nx.TotalSeconds <= BeforeNxt# And Prv_Leftttm_Nx.TotalSeconds > BeforeNxt# Then
                 Get_All_Prayer_Data()
                 Before_After_Salah_Popup_Form.Close()
                 Before_After_Salah_Popup_Form.Check_4_Up_ChkBx.CheckState = CheckState.Unchecked
@@ -397,7 +398,7 @@ Public Class Bubble
                 Before_After_Salah_Popup_Form.Show()
             End If
 
-            If ms_prv_Str = AfterPrv# Then
+            If Elpased_Lst_Prayer.TotalSeconds >= AfterPrv# And Prv_Elpased_Lst_Prayer.TotalSeconds < AfterPrv# Then
                 Get_All_Prayer_Data()
                 Before_After_Salah_Popup_Form.Close()
                 Before_After_Salah_Popup_Form.Check_4_Up_ChkBx.CheckState = CheckState.Checked

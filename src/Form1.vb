@@ -12,6 +12,7 @@ Public Class Form1
         X += 0.1
         If X >= 360 Then X = 0
 
+        Me.BackgroundImage?.Dispose()
         Me.BackgroundImage = DrawProgressBar(e.Graphics, CInt(X))
 
     End Sub
@@ -35,7 +36,8 @@ Public Class Form1
                                                recInner.Height - 30)
 
         g.DrawEllipse(Drawing.Pens.Transparent, recOutter)
-        g.Clip = New Drawing.Region(gp)
+        Dim Clip_Region As New Drawing.Region(gp)
+        g.Clip = Clip_Region
 
         gp.AddPie(recOutter, 180, angle)
         Dim lg As New Drawing.Drawing2D.LinearGradientBrush(recInner,
@@ -46,6 +48,10 @@ Public Class Form1
         ' Invalidating from inside the Paint handler queues another paint, so the slice keeps
         ' advancing without a timer.
         Me.Invalidate(recInner)
+        g.Dispose()
+        Clip_Region.Dispose()
+        gp.Dispose()
+        lg.Dispose()
         Return bmp
 
     End Function

@@ -44,11 +44,13 @@ Module MainModule
 
         Dim request As WebRequest = WebRequest.Create(File_Name)
 
-        Dim response As WebResponse = request.GetResponse()
+        Using response As WebResponse = request.GetResponse()
 
-        Dim reader As StreamReader = New StreamReader(response.GetResponseStream())
+            Using reader As StreamReader = New StreamReader(response.GetResponseStream())
 
-        readWEBJSON = reader.ReadToEnd()
+                readWEBJSON = reader.ReadToEnd()
+            End Using
+        End Using
 
     End Function
 
@@ -158,9 +160,9 @@ Module MainModule
             ExecuteQuery("Update General_Settings Set Value=0 Where Name ='First_Install'")
             ExecuteQuery("Update General_Settings Set Value=NULL Where Name ='Current_Ver'")
         Catch ex As Exception
+            ' Runs again only when a step above failed, so the profile is still rebuilt.
+            SDF(True)
         End Try
-        ' Runs again outside the Try, so the profile is rebuilt even if a step above failed.
-        SDF(True)
     End Sub
     Public Function Get_Lo_La(Optional ByVal latidue As Boolean = True) As Double
         Dim la As Double = DoQuery("settings", " Where Name='La'", "Value")
@@ -362,8 +364,9 @@ Module MainModule
             Try
                 myDA.Fill(DS, Tbl_Name)
             Catch ex As Exception
+                con.Close()
                 If Fld_Name = Nothing Then
-                    Return True
+                    Return Nothing
                 Else
                     Return Nothing
                 End If

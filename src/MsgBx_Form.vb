@@ -111,10 +111,12 @@ Public Class MsgBx_Form
                 ' The font shrinks by 10% per pass until the measured height fits. For example,
                 ' 14.25 gives 12.825, then 11.54.
                 fontSize = (0.9F * fontSize)
+                fnt.Dispose()
             Else
                 Exit Do
             End If
         Loop
+        g.Dispose()
 
         ' Display the text.
         Message_Lbl.Font = fnt
@@ -123,6 +125,10 @@ Public Class MsgBx_Form
     Private Sub Exit_Lbl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Exit_Lbl.Click
         Bubble.Bad_Time_Changed(Now, Now, True)
         Me.Close()
+    End Sub
+
+    Private Sub MsgBx_Form_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Player.controls.stop()
     End Sub
 
     Private Sub Copy_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Copy_Btn.Click

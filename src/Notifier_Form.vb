@@ -12,7 +12,7 @@ Public Class Notifier_Form
     ''' <summary>
     ''' Also wired to the labels and the ring, so the widget can be dragged from any point on it.
     ''' </summary>
-    Private Sub MsgBx_Form_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, CircleProgressBar.MouseMove, Next_Prayer_Lbl.MouseMove, Prv_Prayer_Lbl.MouseMove, Prv_Prayer_Lbl.MouseMove, Next_Prayer_Left_Lbl.MouseMove, Prv_Prayer_Left_Lbl.MouseMove, Hr.MouseMove
+    Private Sub MsgBx_Form_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, CircleProgressBar.MouseMove, Next_Prayer_Lbl.MouseMove, Prv_Prayer_Lbl.MouseMove, Next_Prayer_Left_Lbl.MouseMove, Prv_Prayer_Left_Lbl.MouseMove, Hr.MouseMove
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             ' The first move with the left button down records the grab point. MouseUp clears the
             ' flag so the next drag records a new one.
@@ -128,6 +128,8 @@ Public Class Notifier_Form
                         If Timer_Notifier.Enabled = False Then
                             Timer_Notifier.Enabled = True
                         End If
+                    Else
+                        Timer_Notifier.Enabled = False
                     End If
                     rota = 10
                     x = 12
@@ -197,11 +199,14 @@ Public Class Notifier_Form
         y = 28
         ' The width comes from the previous paint, because Pen_Width is only changed after
         ' drawing.
-        Dim thick As New Pen(New PathGradientBrush(New Point() {New Point(0, 0), New Point(0, Me.ClientRectangle.Height), New Point(Me.ClientRectangle.Width, Me.ClientRectangle.Height), New Point(Me.ClientRectangle.Width, 0)}) With {.SurroundColors = {Color.FromArgb(237, 28, 36), Color.FromArgb(255, 127, 39)}}, Pen_Width)
+        Dim thick_Brush As New PathGradientBrush(New Point() {New Point(0, 0), New Point(0, Me.ClientRectangle.Height), New Point(Me.ClientRectangle.Width, Me.ClientRectangle.Height), New Point(Me.ClientRectangle.Width, 0)}) With {.SurroundColors = {Color.FromArgb(237, 28, 36), Color.FromArgb(255, 127, 39)}}
+        Dim thick As New Pen(thick_Brush, Pen_Width)
         thick.DashCap = DashCap.Round
         g1.SmoothingMode = SmoothingMode.AntiAlias
 
         g1.DrawEllipse(thick, x, y, cx, cy)
+        thick.Dispose()
+        thick_Brush.Dispose()
         Me.BringToFront()
         ' Pen_Width is an Integer, so rota 10 steps it by 1 per paint. A step of 0.2 (rota 2)
         ' rounds away to no change.

@@ -49,6 +49,7 @@ Public Class Salah_Now_Flash
           End If
         End If
       End If
+      reg?.Close()
 
       ' For design 1 on a 1920x1040 working area, the 300x300 window sits at (1615, 735), 5 px
       ' from the corner.
@@ -69,6 +70,8 @@ Public Class Salah_Now_Flash
       ElseIf Athan_Design = 3 Then
         Me.Hide()
         Me.Visible = False
+        ' Showing makes the form visible once Load returns, so it is hidden again after that.
+        BeginInvoke(New MethodInvoker(AddressOf Hide))
         Bubble.NotifyIcon1.Visible = True
         Bubble.NotifyIcon1.BalloonTipTitle = "حان الآن موعد صلاة" + _NextPrayer.Text
         Bubble.NotifyIcon1.BalloonTipText = "حسب التوقيت المحلي لمدينة " & DoQuery("settings", " Where Name='City_Name'", "Value", False)

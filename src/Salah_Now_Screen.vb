@@ -64,6 +64,8 @@ Public Class Salah_Now_Screen
   End Function
 
   Dim i As Integer = 00
+  ' Read once: each read of the resource property makes a new bitmap.
+  Dim Ornament As Image = My.Resources.ornaments2
   ''' <summary>
   ''' At 100 ms per tick and 1 degree per tick, a full turn takes 36 seconds.
   ''' </summary>
@@ -83,7 +85,7 @@ Public Class Salah_Now_Screen
 
       .ScaleTransform(0.7!, 0.7!)
       .RotateTransform(i, MatrixOrder.Append)
-      .DrawImage(My.Resources.ornaments2, Ormenant1_PicBx.Location)
+      .DrawImage(Ornament, Ormenant1_PicBx.Location)
     End With
   End Sub
 

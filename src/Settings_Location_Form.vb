@@ -153,6 +153,8 @@ Public Class Settings_Location_Form
 
         Catch ex As InvalidOperationException
             MessageBox.Show("أدخل المدينة بالصيغة التالية لضمان جودة البحث" & vbNewLine & " المدينة / الحى / الشارع")
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -244,8 +246,9 @@ Public Class Settings_Location_Form
             myWebRequest = WebRequest.Create(File_Name)
             myWebResponse = myWebRequest.GetResponse()
             Application.DoEvents()
-            Dim sr As System.IO.StreamReader = New System.IO.StreamReader(myWebResponse.GetResponseStream())
-            Return sr.ReadToEnd()
+            Using sr As System.IO.StreamReader = New System.IO.StreamReader(myWebResponse.GetResponseStream())
+                Return sr.ReadToEnd()
+            End Using
         Catch ex As Exception
             ' On any failure this returns False instead of text, so JObject.Parse in the callers
             ' throws rather than reading fields.
@@ -287,8 +290,8 @@ Public Class Settings_Location_Form
         Dim Time_Zone As String = CType(jo.SelectToken("timezone"), String)
         Dim TZoffset As String
         TZoffset = CType(jo.SelectToken("offset"), String)
-        Offset_TxtBx.Text = Offset_Fn(TZoffset)
-        Search_TxtBx.Text = Time_Zone & vbTab & Country
+        Invoke(Sub() Offset_TxtBx.Text = Offset_Fn(TZoffset))
+        Invoke(Sub() Search_TxtBx.Text = Time_Zone & vbTab & Country)
 
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
@@ -298,8 +301,8 @@ Public Class Settings_Location_Form
     End Sub
     Private Sub Auto_Locate_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Auto_Locate_Btn.Click
 
-        ' City_Country_From_IP writes Offset_TxtBx and Search_TxtBx from the worker thread. This
-        ' turns off the exception WinForms would raise for those cross-thread calls.
+        ' City_Country_From_IP hands its writes to Offset_TxtBx and Search_TxtBx to the form's
+        ' thread with Invoke; cross-thread checks stay off here as in the rest of the program.
         CheckForIllegalCrossThreadCalls = False
         BackgroundWorker1.RunWorkerAsync()
     End Sub
@@ -316,7 +319,7 @@ Public Class Settings_Location_Form
     Private Sub Get_Angle(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lo_TxtBx.TextChanged, La_TxtBx.TextChanged
         If (La_TxtBx.TextLength = 0) Or (Lo_TxtBx.TextLength = 0) Then
         Else
-            Dim My_Point As New PointF(La_TxtBx.Text, Lo_TxtBx.Text)
+            Dim My_Point As New PointF(Val(La_TxtBx.Text), Val(Lo_TxtBx.Text))
             Dim Target As New PointF(21.42664, 39.82563)
             Dim AngleApplyTelerance As Double
             AngleApplyTelerance = Angle(My_Point, Target)

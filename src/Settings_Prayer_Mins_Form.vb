@@ -179,6 +179,7 @@ Public Class Settings_Prayer_Mins_Form
             Else
                 keyValue = key.GetValue("CurrentVersion").ToString()
                 FlashVersion = keyValue.Split(","c)(0)
+                key.Close()
                 ' Only the first comma-separated part of the version is compared. For example,
                 ' "15,0,0,167" gives 15.
                 If CInt(FlashVersion) < 12 Then

@@ -15,6 +15,9 @@ Public Class DatabaseTests
         Assert.Null(DoQuery("Quotes", " Where ID = -1"))
         Assert.Equal(False, DoQuery("settings", " Where Name='Nothing_Here'", "Value"))
         Assert.Equal("Cairo", DoQuery("settings", " Where Name='City_Name'", "Value"))
+        ' A query that fails is no rows, and leaves the database closed.
+        Assert.Null(DoQuery("No_Such_Table"))
+        Assert.Equal(ConnectionState.Closed, con.State)
     End Sub
 
     <Fact>
@@ -52,5 +55,6 @@ Public Class DatabaseTests
         Reset_SDF()
         Assert.Equal("1", DoQuery("General_Settings", " Where Name='Athan_Design'", "Value"))
         Assert.Equal("0", DoQuery("General_Settings", " Where Name='First_Install'", "Value"))
+        Assert.IsType(Of DBNull)(DoQuery("General_Settings", " Where Name='Current_Ver'", "Value"))
     End Sub
 End Class

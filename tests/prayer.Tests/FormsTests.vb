@@ -130,6 +130,7 @@ Public Class FormsTests
             Pump(300)
             Assert.Contains("العصر", Forms.Bubble.NotifyIcon1.BalloonTipTitle)
             Assert.Contains("Cairo", Forms.Bubble.NotifyIcon1.BalloonTipText)
+            Assert.False(Forms.Salah_Now_Flash.Visible)
         End Sub)
     End Sub
 
@@ -222,6 +223,15 @@ Public Class FormsTests
             Pump(1300)
             Assert.True(Forms.Before_After_Salah_Popup_Form.Visible)
             Assert.Contains("منذ صلاة " & _PrvPrayer.Text, Forms.Before_After_Salah_Popup_Form.Salah_Name_Lbl.Text)
+            ' A late tick that skips the exact second still opens it.
+            Forms.Before_After_Salah_Popup_Form.Close()
+            Prv_Salat_Time = Now.AddSeconds(-899.3)
+            Tick()
+            Assert.False(Forms.Before_After_Salah_Popup_Form.Visible)
+            Threading.Thread.Sleep(1300)
+            Tick()
+            Pump(300)
+            Assert.True(Forms.Before_After_Salah_Popup_Form.Visible)
         End Sub)
     End Sub
 
