@@ -365,11 +365,7 @@ Module MainModule
                 myDA.Fill(DS, Tbl_Name)
             Catch ex As Exception
                 con.Close()
-                If Fld_Name = Nothing Then
-                    Return Nothing
-                Else
-                    Return Nothing
-                End If
+                Return Nothing
             End Try
             con.Close()
             If DS.Tables(Tbl_Name).Rows.Count > 0 Then
