@@ -5,7 +5,7 @@ Public Class Before_After_Salah_Popup_Form
     Public Count_Down_Time As TimeSpan
     Public Count_Up_Time As TimeSpan
 
-    Private Sub ADS_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Before_After_Salah_Popup_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Top = -1
         ' Bottom-right of the working area with a 5 px margin; a 1920x1040 area puts this 320x170

@@ -236,7 +236,7 @@ Public Class Bubble
         End Try
     End Function
 
-    Private Sub Bubble_MouseHover(sender As Object, e As EventArgs) Handles NotifyIcon1.MouseMove
+    Private Sub NotifyIcon1_MouseMove(sender As Object, e As EventArgs) Handles NotifyIcon1.MouseMove
         Dim Msg As String = "صلاتي أولا" + vbNewLine + vbNewLine
 
         If Notifier_Form.Visible = False Then

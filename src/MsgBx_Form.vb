@@ -68,7 +68,7 @@ Public Class MsgBx_Form
         Loop
     End Sub
 
-    Private Sub BackgroundWorker2_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Bubble.Bad_Time_Changed(Now, Now, True)
         FlushMemory()
         Me.Close()
@@ -136,7 +136,7 @@ Public Class MsgBx_Form
         If Not Message_Lbl.Text = "" Then Clipboard.SetText(Message_Lbl.Text)
     End Sub
 
-    Private Sub Message_Lbl_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Message_Lbl.MouseUp
+    Private Sub Message_Lbl_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Message_Lbl.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Right_Click.Show(Me, e.Location)
         End If

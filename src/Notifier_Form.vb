@@ -12,7 +12,7 @@ Public Class Notifier_Form
     ''' <summary>
     ''' Also wired to the labels and the ring, so the widget can be dragged from any point on it.
     ''' </summary>
-    Private Sub MsgBx_Form_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, CircleProgressBar.MouseMove, Next_Prayer_Lbl.MouseMove, Prv_Prayer_Lbl.MouseMove, Next_Prayer_Left_Lbl.MouseMove, Prv_Prayer_Left_Lbl.MouseMove, Hr.MouseMove
+    Private Sub Notifier_Form_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, CircleProgressBar.MouseMove, Next_Prayer_Lbl.MouseMove, Prv_Prayer_Lbl.MouseMove, Next_Prayer_Left_Lbl.MouseMove, Prv_Prayer_Left_Lbl.MouseMove, Hr.MouseMove
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             ' The first move with the left button down records the grab point. MouseUp clears the
             ' flag so the next drag records a new one.
@@ -26,11 +26,11 @@ Public Class Notifier_Form
             Me.Location = New System.Drawing.Point(Me.Location.X + e.X - MouseIsDownLoc.X, Me.Location.Y + e.Y - MouseIsDownLoc.Y)
         End If
     End Sub
-    Private Sub MsgBx_Form_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp, CircleProgressBar.MouseUp, Next_Prayer_Lbl.MouseUp, Prv_Prayer_Lbl.MouseUp, Prv_Prayer_Lbl.MouseUp, Next_Prayer_Left_Lbl.MouseUp, Prv_Prayer_Left_Lbl.MouseUp, Hr.MouseUp
+    Private Sub Notifier_Form_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp, CircleProgressBar.MouseUp, Next_Prayer_Lbl.MouseUp, Prv_Prayer_Lbl.MouseUp, Next_Prayer_Left_Lbl.MouseUp, Prv_Prayer_Left_Lbl.MouseUp, Hr.MouseUp
         MouseIsDown = False
     End Sub
 
-    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Notifier_Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.TopMost = True
         Dim Loc = DoQuery("General_Settings", " Where Name=N'Notification_Circle_Location'", "Value")
 
@@ -81,14 +81,14 @@ Public Class Notifier_Form
         Timer_Notifier.Interval = 35
         rota = 10
     End Sub
-    Private Sub MainForm_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseEnter, CircleProgressBar.MouseEnter
+    Private Sub Notifier_Form_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseEnter, CircleProgressBar.MouseEnter
         Me.Opacity = 0.9
     End Sub
-    Private Sub MainForm_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseLeave, CircleProgressBar.MouseLeave
+    Private Sub Notifier_Form_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseLeave, CircleProgressBar.MouseLeave
         ' Reads the setting again, so a changed opacity takes effect on the next mouse leave.
         Me.Opacity = DoQuery("General_Settings", " Where Name=N'Circle_Opacity'", "Value")
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Prayer.Tick
+    Private Sub Timer_Prayer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Prayer.Tick
         Dim Time_left As TimeSpan = Nxt_Salat_Time - Now
         Dim bounds_hours_min As TimeSpan = Nxt_Salat_Time - Prv_Salat_Time
         ' Recomputes once the next prayer time is reached, or when the clock jumped between ticks.
@@ -234,7 +234,7 @@ Public Class Notifier_Form
         Next
     End Sub
 
-    Private Sub Item1ToolStripMenuItem_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp, CircleProgressBar.MouseUp, Next_Prayer_Lbl.MouseUp, Prv_Prayer_Lbl.MouseUp, Prv_Prayer_Lbl.MouseUp, Next_Prayer_Left_Lbl.MouseUp, Prv_Prayer_Left_Lbl.MouseUp, Hr.MouseUp
+    Private Sub Show_Menu_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp, CircleProgressBar.MouseUp, Next_Prayer_Lbl.MouseUp, Prv_Prayer_Lbl.MouseUp, Next_Prayer_Left_Lbl.MouseUp, Prv_Prayer_Left_Lbl.MouseUp, Hr.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
             Dim coun, City As Object
@@ -246,7 +246,7 @@ Public Class Notifier_Form
         End If
     End Sub
 
-    Private Sub City_Name_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Settings_Location.Click
+    Private Sub Settings_Location_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Settings_Location.Click
         ' Stops the pulse and keeps the tick from restarting it while settings are open.
         Start_Timer_Notifier = False
         Timer_Notifier.Enabled = False

@@ -8,7 +8,7 @@ Public Class Salah_Now_Flash
   ''' Runs after the form has closed, so Build_Txts follows every close, including the FSCommand
   ''' "Close" path.
   ''' </summary>
-  Private Sub Salah_Now_Flash_ChangeUICues(sender As Object, e As System.EventArgs) Handles Me.FormClosed
+  Private Sub Salah_Now_Flash_FormClosed(sender As Object, e As System.EventArgs) Handles Me.FormClosed
     Call Build_Txts()
   End Sub
 
@@ -91,7 +91,7 @@ Public Class Salah_Now_Flash
 
   End Sub
 
-  Private Sub oFlash_FSCommand(ByVal sender As Object, ByVal e As _IShockwaveFlashEvents_FSCommandEvent) Handles Pray_Now_Flash.FSCommand
+  Private Sub Pray_Now_Flash_FSCommand(ByVal sender As Object, ByVal e As _IShockwaveFlashEvents_FSCommandEvent) Handles Pray_Now_Flash.FSCommand
     If e.command = "Close" Then
       GC.SuppressFinalize(Me)
       FlushMemory()

@@ -77,7 +77,7 @@ Public Class Salah_Now_Screen
     Ormenant1_PicBx.Invalidate()
   End Sub
 
-  Private Sub PictureBox1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Ormenant1_PicBx.Paint
+  Private Sub Ormenant1_PicBx_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Ormenant1_PicBx.Paint
     With e.Graphics
       ' Translate and scale are prepended and the rotation is appended. The image is scaled by
       ' 0.7, shifted up-left by half the box, then rotated about the box's top-left corner.

@@ -11,12 +11,12 @@ Public Class Settings_Location_Form
     ''' only swaps its Source.
     ''' </summary>
     Dim ehImage As New System.Windows.Controls.Image
-    Private Sub Settings_Form_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Settings_Location_Form_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Load clears this flag and close sets it again, so it is False exactly while this form is
         ' open.
         Start_Timer_Notifier = True
     End Sub
-    Private Sub Settings_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Settings_Location_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Start_Timer_Notifier = False
             SDF(False)

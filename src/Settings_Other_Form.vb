@@ -1,10 +1,10 @@
 Public Class Settings_Other_Form
-    Private Sub Settings_Prayer_Mins_Form_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Settings_Other_Form_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' Resumes the notifier paused in Load.
         Start_Timer_Notifier = True
     End Sub
 
-    Private Sub Settings_Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Settings_Other_Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' If any assignment throws, every later one is skipped; the message box shows and the
         ' remaining controls keep their designer defaults.
         Try

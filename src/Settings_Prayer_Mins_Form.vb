@@ -5,7 +5,7 @@ Public Class Settings_Prayer_Mins_Form
     Private Sub Settings_Prayer_Mins_Form_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Start_Timer_Notifier = True
     End Sub
-    Private Sub Settings_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Settings_Prayer_Mins_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             ' The player is added to the form but hidden, so it is only used for audio previews.
             Me.Controls.Add(myMediaPlayer)
@@ -88,7 +88,7 @@ Public Class Settings_Prayer_Mins_Form
         Build_Txts()
         MsgBox("تم الحفظ")
     End Sub
-    Private Sub Athan_Test_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Athan_Test_Btn.Click
+    Private Sub Athan_Test_Btn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Athan_Test_Btn.Click
         myMediaPlayer.Ctlcontrols.stop()
         If Salah_Now_Flash.Visible = True Then Salah_Now_Flash.Close()
         Build_Txts()
@@ -119,7 +119,7 @@ Public Class Settings_Prayer_Mins_Form
         ' here, then 70 on the player's 0–100 scale. Save divides by 10 to reverse this.
         Athan_Volume_UpDwn.Value = (DoQuery("General_Settings", " Where Name='Athan_Volume'", "Value", False) * 10)
     End Sub
-    Private Sub Azan_Snd_CmbBx_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Azan_Snd_CmbBx.SelectedValueChanged
+    Private Sub Azan_Snd_CmbBx_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Azan_Snd_CmbBx.SelectedValueChanged
         Try
             ' Skip previews caused by code, such as the Text set while loading, and play only when
             ' the user changed the box. If ActiveControl is Nothing, the exception is swallowed
