@@ -59,14 +59,14 @@ Public Class Bubble
     Private Sub check_First_Install_n_UpGrade()
         Try
             Try
-                Dim First_Installl As Object = DoQuery("General_Settings", " Where Name ='First_Install'", "Value", False)
-                Dim Current_Appp_Ver As Object = DoQuery("General_Settings", " Where Name ='Current_Ver'", "Value", False)
+                Dim First_Install As Object = DoQuery("General_Settings", " Where Name ='First_Install'", "Value", False)
+                Dim Current_App_Ver As Object = DoQuery("General_Settings", " Where Name ='Current_Ver'", "Value", False)
                 Program_Ver = System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString()
                 ' Any value other than 1 resets all settings, reapplies the startup entry and
                 ' opens the city page. The marker and the version are written even when the ping
                 ' or the location lookup fails or throws. Any other exception falls back to SDF(True).
-                If First_Installl <> 1 Then                 'open for first time or new version
-                    ChecK_StartUP()
+                If First_Install <> 1 Then                 'open for first time or new version
+                    Check_StartUp()
                     Reset_SDF()
                     MsgBox("تم تصفير اعدادات البرنامج" + vbNewLine + "ستحتاج الى اختيار المدينة والتنبيهات من جديد")
                     Form_Embd = Settings_Location_Form
@@ -97,21 +97,21 @@ Public Class Bubble
 
         End Try
     End Sub
-    Private Sub ChecK_StartUP()
-        Dim Applicattion_Name As String = Application.ProductName
-        Dim Applicattion_Path As String = Application.ExecutablePath
+    Private Sub Check_StartUp()
+        Dim Application_Name As String = Application.ProductName
+        Dim Application_Path As String = Application.ExecutablePath
         Dim Open_at_Startup As Object = DoQuery("General_Settings", " Where Name='Startup_Windows'", "Value", False)
 
         If Open_at_Startup Then
             ' The value is named after ProductName and the path is quoted so paths containing
             ' spaces still start.
             Dim Startup_Reg_Key As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-            Startup_Reg_Key.SetValue(Applicattion_Name, """" & Applicattion_Path & """")
+            Startup_Reg_Key.SetValue(Application_Name, """" & Application_Path & """")
             Startup_Reg_Key.Close()
         Else
             Dim Startup_Reg_Key As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
             ' Passing False means a missing value does not throw.
-            Startup_Reg_Key.DeleteValue(Applicattion_Name, False)
+            Startup_Reg_Key.DeleteValue(Application_Name, False)
             Startup_Reg_Key.Close()
         End If
     End Sub
@@ -129,10 +129,10 @@ Public Class Bubble
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             If My.Computer.Network.Ping("www.appmaker.example") Then
-                Dim Ver_Jason As Object = readWEBJSON("http://www.appmaker.example/salaty/JSON/settings.php")
+                Dim Ver_Json As Object = readWEBJSON("http://www.appmaker.example/salaty/JSON/settings.php")
                 Program_Ver = System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString()
 
-                Dim jo As JObject = JObject.Parse(Ver_Jason)
+                Dim jo As JObject = JObject.Parse(Ver_Json)
                 ' Tokens are read by array position, so the order of the server's Settings array
                 ' must not change.
                 New_Ver = jo.SelectToken("Settings[2].Ver")
@@ -163,9 +163,9 @@ Public Class Bubble
 #End Region
     Private Sub Show_Do3aa_Mins()
         Try
-            Dim Down_x_Mis = DoQuery("General_Settings", " Where Name ='Show_Do3aa_XMins'", "Value", False)
+            Dim Do3aa_XMins = DoQuery("General_Settings", " Where Name ='Show_Do3aa_XMins'", "Value", False)
             ' The next supplication is due the configured number of minutes from now.
-            Show_Do3aa_At = Now.AddMinutes(Down_x_Mis)
+            Show_Do3aa_At = Now.AddMinutes(Do3aa_XMins)
             Enable_Show_Do3aa = DoQuery("General_Settings", " Where Name ='Enable_Show_Do3aa'", "Value", False)
         Catch ex As Exception
             MsgBox("Show_Do3aa_Mins" + ex.Message)
@@ -252,9 +252,9 @@ Public Class Bubble
         If Enable_Show_Do3aa = True Then
             Dim Do3aa_left As TimeSpan = Show_Do3aa_At - Now
             ' The "m\:s" format drops hours and does not pad, so 1:05:07 left is shown as 5:7.
-            Dim Do3aaa As String = Do3aa_left.ToString("m\:s")
+            Dim Do3aa_left_Str As String = Do3aa_left.ToString("m\:s")
             If MsgBx_Form.Visible = False Then
-                Msg += "ذكر" + Do3aaa
+                Msg += "ذكر" + Do3aa_left_Str
             End If
         End If
 
@@ -302,13 +302,13 @@ Public Class Bubble
             If Bad_Time_Changed(Prv_Time_Now, Now) Then
                 Get_All_Prayer_Data()
             End If
-            Dim Leftttm_Nx As TimeSpan = Nxt_Salat_Time - Now
-            Dim Elpased_Lst_Prayer As TimeSpan = Now - Prv_Salat_Time
+            Dim Left_To_Nxt As TimeSpan = Nxt_Salat_Time - Now
+            Dim Elapsed_Lst_Prayer As TimeSpan = Now - Prv_Salat_Time
             ' The same two spans at the previous tick. The before and after popups below fire on
             ' the first tick that has reached their threshold, the tick before being short of it,
             ' so a late tick that skips the exact second still fires them once.
-            Dim Prv_Leftttm_Nx As TimeSpan = Nxt_Salat_Time - Prv_Time_Now
-            Dim Prv_Elpased_Lst_Prayer As TimeSpan = Prv_Time_Now - Prv_Salat_Time
+            Dim Prv_Left_To_Nxt As TimeSpan = Nxt_Salat_Time - Prv_Time_Now
+            Dim Prv_Elapsed_Lst_Prayer As TimeSpan = Prv_Time_Now - Prv_Salat_Time
             Dim Do3aa_left As TimeSpan = Show_Do3aa_At - Now
             Dim day_diff As TimeSpan = Nxt_Salat_Time.Date - Prv_Salat_Time.Date
             ' Index 6 is folded back. If the previous and next prayers fall on the same date, the
@@ -346,23 +346,23 @@ Public Class Bubble
             ' This branch is taken once the next prayer is within one second or already past. A
             ' positive remainder uses the alarm flag of Nxt_i, anything else uses the flag of
             ' Prv_i.
-            If Format(Leftttm_Nx.TotalMilliseconds, "0") <= 1000 Then
+            If Format(Left_To_Nxt.TotalMilliseconds, "0") <= 1000 Then
 
                 Dim Alrm_4_Salat() As String = Split(DoQuery("General_Settings", " Where Name=N'Prayer_Notif_At_Mins'", "Value", False), ",", )
 
                 Try
-                    If Leftttm_Nx.TotalSeconds > 0 Then
+                    If Left_To_Nxt.TotalSeconds > 0 Then
                         Try
-                            Dim Nxt_ii As Integer = 1
+                            Dim Nxt_Alrm As Integer = 1
                             Try
                                 ' A missing or unparsable flag leaves 1, so the at-prayer alarm
                                 ' stays on by default.
-                                Nxt_ii = Alrm_4_Salat(Nxt_i)
+                                Nxt_Alrm = Alrm_4_Salat(Nxt_i)
                             Catch ex As Exception
-                                Nxt_ii = 1
+                                Nxt_Alrm = 1
                             End Try
 
-                            If Nxt_ii = 1 Then
+                            If Nxt_Alrm = 1 Then
                                 ' Closing the before/after popup and then the flash, before
                                 ' showing the flash again, leaves only a freshly opened at-prayer
                                 ' window on screen.
@@ -390,7 +390,7 @@ Public Class Bubble
                     Notifier_Form.Show()
                 End If
                 FlushMemory()
-            ElseIf Leftttm_Nx.TotalSeconds <= BeforeNxt# And Prv_Leftttm_Nx.TotalSeconds > BeforeNxt# Then
+            ElseIf Left_To_Nxt.TotalSeconds <= BeforeNxt# And Prv_Left_To_Nxt.TotalSeconds > BeforeNxt# Then
                 Get_All_Prayer_Data()
                 Before_After_Salah_Popup_Form.Close()
                 Before_After_Salah_Popup_Form.Check_4_Up_ChkBx.CheckState = CheckState.Unchecked
@@ -398,7 +398,7 @@ Public Class Bubble
                 Before_After_Salah_Popup_Form.Show()
             End If
 
-            If Elpased_Lst_Prayer.TotalSeconds >= AfterPrv# And Prv_Elpased_Lst_Prayer.TotalSeconds < AfterPrv# Then
+            If Elapsed_Lst_Prayer.TotalSeconds >= AfterPrv# And Prv_Elapsed_Lst_Prayer.TotalSeconds < AfterPrv# Then
                 Get_All_Prayer_Data()
                 Before_After_Salah_Popup_Form.Close()
                 Before_After_Salah_Popup_Form.Check_4_Up_ChkBx.CheckState = CheckState.Checked

@@ -30,16 +30,16 @@ Public Class Form1
         ' 180 starts the slice at the left edge, sweeping clockwise.
         gp.AddPie(recInner, 180, angle)
 
-        Dim recOutter As New Drawing.Rectangle(recInner.X + 15,
+        Dim recOuter As New Drawing.Rectangle(recInner.X + 15,
                                                recInner.Y + 15,
                                                recInner.Width - 30,
                                                recInner.Height - 30)
 
-        g.DrawEllipse(Drawing.Pens.Transparent, recOutter)
+        g.DrawEllipse(Drawing.Pens.Transparent, recOuter)
         Dim Clip_Region As New Drawing.Region(gp)
         g.Clip = Clip_Region
 
-        gp.AddPie(recOutter, 180, angle)
+        gp.AddPie(recOuter, 180, angle)
         Dim lg As New Drawing.Drawing2D.LinearGradientBrush(recInner,
                                                             Color.Red, Color.Blue, 45)
 

@@ -164,10 +164,10 @@ Module MainModule
             SDF(True)
         End Try
     End Sub
-    Public Function Get_Lo_La(Optional ByVal latidue As Boolean = True) As Double
+    Public Function Get_Lo_La(Optional ByVal latitude As Boolean = True) As Double
         Dim la As Double = DoQuery("settings", " Where Name='La'", "Value")
         Dim Lo As Double = DoQuery("settings", " Where Name='Lo'", "Value")
-        If latidue = True Then
+        If latitude = True Then
             Get_Lo_La = la
         Else
             Get_Lo_La = Lo
@@ -249,7 +249,7 @@ Module MainModule
 
             ' The x-th phrase row takes the x-th interval, so intervals must hold at least as many
             ' comma-separated entries as rows returned.
-            Dim browse As String() = Split(intervals, ",")
+            Dim interval_Arr As String() = Split(intervals, ",")
 
             Dim Is_Fajr_Str As String = " "
 
@@ -266,9 +266,9 @@ Module MainModule
             If DoQuery("Athan_Phrases", Is_Fajr_Str) Then
 
                 For Each item In DS.Tables("Athan_Phrases").Rows
-                    Dim browse_str = browse(x)
+                    Dim interval_Str = interval_Arr(x)
                     Dim URLValue = item.item("URL")
-                    file_data &= User_Profile_Path & "Athan_Phrases\" & URLValue & "," & browse_str & vbCrLf
+                    file_data &= User_Profile_Path & "Athan_Phrases\" & URLValue & "," & interval_Str & vbCrLf
                     x += 1
                 Next
             End If
@@ -339,11 +339,11 @@ Module MainModule
     ''' Fld_Name it returns True when rows exist and Nothing when none do. With Fld_Name it returns
     ''' the field of the first row, or False when there are no rows.
     ''' </summary>
-    Public Function DoQuery(ByVal Tbl_Name As String, Optional ByVal Query As String = Nothing, Optional ByVal Fld_Name As String = Nothing, Optional ByVal Select_Cmplete_Query As Boolean = False)
+    Public Function DoQuery(ByVal Tbl_Name As String, Optional ByVal Query As String = Nothing, Optional ByVal Fld_Name As String = Nothing, Optional ByVal Select_Complete_Query As Boolean = False)
         Try
 
             Dim com = New SqlCeCommand("Select * from " & Tbl_Name & Query, con)
-            If Select_Cmplete_Query Then
+            If Select_Complete_Query Then
                 com = New SqlCeCommand(Query, con)
             End If
             If con.State = ConnectionState.Closed Then
@@ -414,10 +414,9 @@ Module MainModule
         Dim prayers As New PrayTime
         Dim sp1 As TimeSpan
         Dim sp2 As TimeSpan
-        Dim SubsGreater As TimeSpan
         Dim Nxt_Prayer As Date
-        Dim Prv_Prayer_str As Date
-        Dim prayerTimesNext() As String
+        Dim Prv_Prayer_Time As Date
+        Dim prayerTimesToday() As String
         Dim Summer As Double
         Dim Today = Now
         Dim yesterday As Date = Today.AddDays(-1)
@@ -432,33 +431,32 @@ Module MainModule
         Tz = Val(Tz)
         Tz += Summer
 
-        prayerTimesNext = prayers.getDatePrayerTimes(Today.Year, Today.Month, Today.Day, La, Lo, Tz)
+        prayerTimesToday = prayers.getDatePrayerTimes(Today.Year, Today.Month, Today.Day, La, Lo, Tz)
 
         Dim FirstTime = Now
 
         ' The first i where previous <= now <= next wins. At exactly a prayer time, that prayer is
         ' shown as next, not previous.
-        For i = 0 To prayerTimesNext.Length - 1
+        For i = 0 To prayerTimesToday.Length - 1
             Nxt_i = i
             Prv_i = i - 1
-            Nxt_Prayer = CDate(Today.Date & " " & prayerTimesNext(i))
+            Nxt_Prayer = CDate(Today.Date & " " & prayerTimesToday(i))
             Try
                 ' For i = 0 the index -1 throws, so the catch takes yesterday's last time as the
                 ' previous prayer.
-                Prv_Prayer_str = CDate(Today.Date & " " & prayerTimesNext(i - 1))
+                Prv_Prayer_Time = CDate(Today.Date & " " & prayerTimesToday(i - 1))
             Catch ex As Exception
-                Dim prayerTimesEns() As String = prayers.getDatePrayerTimes(yesterday.Year, yesterday.Month, yesterday.Day, La, Lo, Tz)
-                Prv_Prayer_str = CDate(yesterday.Date & " " & prayerTimesEns(prayerTimesEns.Length - 1))
-                Prv_i = prayerTimesEns.Length - 1
+                Dim prayerTimesYesterday() As String = prayers.getDatePrayerTimes(yesterday.Year, yesterday.Month, yesterday.Day, La, Lo, Tz)
+                Prv_Prayer_Time = CDate(yesterday.Date & " " & prayerTimesYesterday(prayerTimesYesterday.Length - 1))
+                Prv_i = prayerTimesYesterday.Length - 1
             End Try
 
-            sp2 = FirstTime - Prv_Prayer_str
+            sp2 = FirstTime - Prv_Prayer_Time
             sp1 = Nxt_Prayer - FirstTime
 
             If sp2.TotalSeconds >= 0 And sp1.TotalSeconds >= 0 Then
-                Prv_Salat_Time = Prv_Prayer_str
+                Prv_Salat_Time = Prv_Prayer_Time
                 Nxt_Salat_Time = Nxt_Prayer
-                SubsGreater = Nxt_Salat_Time - Prv_Salat_Time
                 ' timeNames is indexed by position in the times array, so its order and length
                 ' must match what getDatePrayerTimes returns. Indexes 4 and 5 show the same name.
                 Next_Prayer.Text = timeNames(i)
@@ -471,14 +469,13 @@ Module MainModule
         ' and the next is tomorrow's first.
         Prv_Salat_Time = Nxt_Prayer
 
-        Dim prayerTimes1() As String = prayers.getDatePrayerTimes(tomorrow.Year, tomorrow.Month, tomorrow.Day, La, Lo, Tz)
-        Nxt_Prayer = CDate(tomorrow.Date & " " & prayerTimes1(0))
+        Dim prayerTimesTomorrow() As String = prayers.getDatePrayerTimes(tomorrow.Year, tomorrow.Month, tomorrow.Day, La, Lo, Tz)
+        Nxt_Prayer = CDate(tomorrow.Date & " " & prayerTimesTomorrow(0))
 
         Nxt_Salat_Time = Nxt_Prayer
-        SubsGreater = Nxt_Salat_Time - Prv_Salat_Time
 
         Next_Prayer.Text = timeNames(0)
-        Prv_Prayer.Text = timeNames(prayerTimesNext.Length - 1)
+        Prv_Prayer.Text = timeNames(prayerTimesToday.Length - 1)
 
     End Sub
 

@@ -38,17 +38,17 @@ Public Class MsgBx_Form
         Dim Notification_Snd_Name = DoQuery("General_Settings", " Where Name='Notification_Snd_Name'", "Value", False)
         ' Appending "" turns a missing name into an empty string, and doubling single quotes keeps
         ' the name a valid SQL literal.
-        Dim Notification_Snd_Row = DoQuery("Notification_Snds", " Where Name='" & Replace(Notification_Snd_Name & "", "'", "''") & "'", "Value", False)
-        Player.URL = User_Profile_Path & "\MP3\" & Notification_Snd_Row.ToString
+        Dim Notification_Snd_File = DoQuery("Notification_Snds", " Where Name='" & Replace(Notification_Snd_Name & "", "'", "''") & "'", "Value", False)
+        Player.URL = User_Profile_Path & "\MP3\" & Notification_Snd_File.ToString
         Player.controls.play()
-        Dim DoneLoadingDo3aa = DoQuery("General_Settings", " Where Name='Hide_Do3aa_With_XMin'", "Value", False)
-        Dim dt_T As DateTime = Now.AddMinutes(DoneLoadingDo3aa)
-        Dim Span As TimeSpan = dt_T - Now
+        Dim Hide_Do3aa_Mins = DoQuery("General_Settings", " Where Name='Hide_Do3aa_With_XMin'", "Value", False)
+        Dim Hide_At As DateTime = Now.AddMinutes(Hide_Do3aa_Mins)
+        Dim Span As TimeSpan = Hide_At - Now
 
         Dim v As String
         Dim a As Double
         Do
-            Span = dt_T - Now
+            Span = Hide_At - Now
             v = Span.ToString("hh\:mm\:ss")
             Invoke(Sub() Hide_Within_Lbl.Text = v)
             ' While paused, the deadline is moved to now plus the time left, so the countdown
@@ -56,7 +56,7 @@ Public Class MsgBx_Form
             ' minutes until unchecked.
             If Pause_ChkBx.Checked Then
                 a = Span.TotalMinutes
-                dt_T = Now.AddMinutes(a)
+                Hide_At = Now.AddMinutes(a)
             Else
                 Invoke(Sub() Hide_Within_Lbl.Refresh())
                 ' The loop ends once one second or less remains, so the last value shown is about

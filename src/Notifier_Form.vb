@@ -237,11 +237,11 @@ Public Class Notifier_Form
     Private Sub Show_Menu_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp, CircleProgressBar.MouseUp, Next_Prayer_Lbl.MouseUp, Prv_Prayer_Lbl.MouseUp, Next_Prayer_Left_Lbl.MouseUp, Prv_Prayer_Left_Lbl.MouseUp, Hr.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
-            Dim coun, City As Object
-            coun = DoQuery("settings", " Where Name='Country_Code'", "Value")
+            Dim Country, City As Object
+            Country = DoQuery("settings", " Where Name='Country_Code'", "Value")
             City = DoQuery("settings", " Where Name='City_Name'", "Value")
             ' Built on every right-click so a changed city or country shows at once.
-            Settings_Location.Text = City & " - " & coun
+            Settings_Location.Text = City & " - " & Country
             ContextMenuStrip1.Show(Me, e.Location)
         End If
     End Sub

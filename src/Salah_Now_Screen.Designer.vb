@@ -26,11 +26,11 @@ Partial Class Salah_Now_Screen
     Me.Azan_name_Now_Lbl = New System.Windows.Forms.Label()
     Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
     Me.Athan_Phrase_PicBx = New System.Windows.Forms.PictureBox()
-    Me.Ormenant1_PicBx = New System.Windows.Forms.PictureBox()
-    Me.Ormenant2_PicBx = New System.Windows.Forms.PictureBox()
+    Me.Ornament1_PicBx = New System.Windows.Forms.PictureBox()
+    Me.Ornament2_PicBx = New System.Windows.Forms.PictureBox()
     CType(Me.Athan_Phrase_PicBx, System.ComponentModel.ISupportInitialize).BeginInit()
-    CType(Me.Ormenant1_PicBx, System.ComponentModel.ISupportInitialize).BeginInit()
-    CType(Me.Ormenant2_PicBx, System.ComponentModel.ISupportInitialize).BeginInit()
+    CType(Me.Ornament1_PicBx, System.ComponentModel.ISupportInitialize).BeginInit()
+    CType(Me.Ornament2_PicBx, System.ComponentModel.ISupportInitialize).BeginInit()
     Me.SuspendLayout()
     '
     'Azan_name_Now_Lbl
@@ -49,27 +49,27 @@ Partial Class Salah_Now_Screen
     Me.Azan_name_Now_Lbl.Text = "Azan"
     Me.Azan_name_Now_Lbl.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
     '
-    'Ormenant1_PicBx
+    'Ornament1_PicBx
     '
-    Me.Ormenant1_PicBx.Anchor = System.Windows.Forms.AnchorStyles.None
-    Me.Ormenant1_PicBx.BackColor = System.Drawing.Color.Transparent
-    Me.Ormenant1_PicBx.Image = My.Resources.Resources.ornaments2
-    Me.Ormenant1_PicBx.Location = New System.Drawing.Point(0, 0)
-    Me.Ormenant1_PicBx.Name = "Ormenant1_PicBx"
-    Me.Ormenant1_PicBx.Size = New System.Drawing.Size(10, 35)
-    Me.Ormenant1_PicBx.TabIndex = 1
-    Me.Ormenant1_PicBx.TabStop = False
+    Me.Ornament1_PicBx.Anchor = System.Windows.Forms.AnchorStyles.None
+    Me.Ornament1_PicBx.BackColor = System.Drawing.Color.Transparent
+    Me.Ornament1_PicBx.Image = My.Resources.Resources.ornaments2
+    Me.Ornament1_PicBx.Location = New System.Drawing.Point(0, 0)
+    Me.Ornament1_PicBx.Name = "Ornament1_PicBx"
+    Me.Ornament1_PicBx.Size = New System.Drawing.Size(10, 35)
+    Me.Ornament1_PicBx.TabIndex = 1
+    Me.Ornament1_PicBx.TabStop = False
     '
-    'Ormenant2_PicBx
+    'Ornament2_PicBx
     '
-    Me.Ormenant2_PicBx.Anchor = System.Windows.Forms.AnchorStyles.None
-    Me.Ormenant2_PicBx.BackColor = System.Drawing.Color.Transparent
-    Me.Ormenant2_PicBx.Image = My.Resources.Resources.ornaments2
-    Me.Ormenant2_PicBx.Location = New System.Drawing.Point(0, 28)
-    Me.Ormenant2_PicBx.Name = "Ormenant2_PicBx"
-    Me.Ormenant2_PicBx.Size = New System.Drawing.Size(10, 25)
-    Me.Ormenant2_PicBx.TabIndex = 2
-    Me.Ormenant2_PicBx.TabStop = False
+    Me.Ornament2_PicBx.Anchor = System.Windows.Forms.AnchorStyles.None
+    Me.Ornament2_PicBx.BackColor = System.Drawing.Color.Transparent
+    Me.Ornament2_PicBx.Image = My.Resources.Resources.ornaments2
+    Me.Ornament2_PicBx.Location = New System.Drawing.Point(0, 28)
+    Me.Ornament2_PicBx.Name = "Ornament2_PicBx"
+    Me.Ornament2_PicBx.Size = New System.Drawing.Size(10, 25)
+    Me.Ornament2_PicBx.TabIndex = 2
+    Me.Ornament2_PicBx.TabStop = False
     '
     'Salah_Now_Screen
     '
@@ -79,23 +79,23 @@ Partial Class Salah_Now_Screen
     Me.ClientSize = New System.Drawing.Size(80, 61)
     Me.Controls.Add(Me.Athan_Phrase_PicBx)
     Me.Controls.Add(Me.Azan_name_Now_Lbl)
-    Me.Controls.Add(Me.Ormenant1_PicBx)
-    Me.Controls.Add(Me.Ormenant2_PicBx)
+    Me.Controls.Add(Me.Ornament1_PicBx)
+    Me.Controls.Add(Me.Ornament2_PicBx)
     Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
     Me.ImeMode = System.Windows.Forms.ImeMode.Katakana
     Me.Name = "Salah_Now_Screen"
     Me.Text = "Salah_Now_Screen"
     Me.TransparencyKey = System.Drawing.SystemColors.Control
     CType(Me.Athan_Phrase_PicBx, System.ComponentModel.ISupportInitialize).EndInit()
-    CType(Me.Ormenant1_PicBx, System.ComponentModel.ISupportInitialize).EndInit()
-    CType(Me.Ormenant2_PicBx, System.ComponentModel.ISupportInitialize).EndInit()
+    CType(Me.Ornament1_PicBx, System.ComponentModel.ISupportInitialize).EndInit()
+    CType(Me.Ornament2_PicBx, System.ComponentModel.ISupportInitialize).EndInit()
     Me.ResumeLayout(False)
     Me.PerformLayout()
 
   End Sub
   Friend WithEvents Azan_name_Now_Lbl As System.Windows.Forms.Label
-  Friend WithEvents Ormenant1_PicBx As System.Windows.Forms.PictureBox
+  Friend WithEvents Ornament1_PicBx As System.Windows.Forms.PictureBox
   Friend WithEvents Timer1 As System.Windows.Forms.Timer
-  Friend WithEvents Ormenant2_PicBx As System.Windows.Forms.PictureBox
+  Friend WithEvents Ornament2_PicBx As System.Windows.Forms.PictureBox
   Friend WithEvents Athan_Phrase_PicBx As System.Windows.Forms.PictureBox
 End Class

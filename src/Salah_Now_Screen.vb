@@ -22,17 +22,17 @@ Public Class Salah_Now_Screen
     Timer1.Interval = 100
 
     ' The image is cleared so that only the rotated drawing from the Paint handler shows.
-    Ormenant1_PicBx.Image = Nothing
-    Ormenant1_PicBx.Location = New Point(0, 0)
-    Ormenant1_PicBx.Width = 695
-    Ormenant1_PicBx.Height = 695
+    Ornament1_PicBx.Image = Nothing
+    Ornament1_PicBx.Location = New Point(0, 0)
+    Ornament1_PicBx.Width = 695
+    Ornament1_PicBx.Height = 695
 
-    Ormenant2_PicBx.Image = ChangeOpacity(Ormenant2_PicBx.Image, 0.5!)
+    Ornament2_PicBx.Image = ChangeOpacity(Ornament2_PicBx.Image, 0.5!)
 
 
-    Ormenant2_PicBx.Location = New Point((Me.Width \ 2), (Me.Height \ 2))
-    Ormenant2_PicBx.Width = 695
-    Ormenant2_PicBx.Height = 695
+    Ornament2_PicBx.Location = New Point((Me.Width \ 2), (Me.Height \ 2))
+    Ornament2_PicBx.Width = 695
+    Ornament2_PicBx.Height = 695
 
     Athan_Phrase_PicBx.Width = 100
     Athan_Phrase_PicBx.Height = 100
@@ -52,14 +52,14 @@ Public Class Salah_Now_Screen
   ''' </summary>
   Public Shared Function ChangeOpacity(img As Image, opacityvalue As Single) As Bitmap
     Dim bmp As New Bitmap(img.Width, img.Height)
-    Dim graphics__1 As Graphics = Graphics.FromImage(bmp)
+    Dim g As Graphics = Graphics.FromImage(bmp)
     Dim colormatrix As New ColorMatrix()
     colormatrix.Matrix33 = opacityvalue
     Dim imgAttribute As New ImageAttributes()
     imgAttribute.SetColorMatrix(colormatrix, ColorMatrixFlag.[Default], ColorAdjustType.Bitmap)
-    graphics__1.DrawImage(img, New Rectangle(0, 0, bmp.Width, bmp.Height), 0, 0, img.Width, img.Height, _
+    g.DrawImage(img, New Rectangle(0, 0, bmp.Width, bmp.Height), 0, 0, img.Width, img.Height, _
                           GraphicsUnit.Pixel, imgAttribute)
-    graphics__1.Dispose()
+    g.Dispose()
     Return bmp
   End Function
 
@@ -74,18 +74,18 @@ Public Class Salah_Now_Screen
     If i = 360 Then
       i = 0
     End If
-    Ormenant1_PicBx.Invalidate()
+    Ornament1_PicBx.Invalidate()
   End Sub
 
-  Private Sub Ormenant1_PicBx_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Ormenant1_PicBx.Paint
+  Private Sub Ornament1_PicBx_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Ornament1_PicBx.Paint
     With e.Graphics
       ' Translate and scale are prepended and the rotation is appended. The image is scaled by
       ' 0.7, shifted up-left by half the box, then rotated about the box's top-left corner.
-      .TranslateTransform(-Ormenant1_PicBx.Width \ 2, -Ormenant1_PicBx.Height \ 2)
+      .TranslateTransform(-Ornament1_PicBx.Width \ 2, -Ornament1_PicBx.Height \ 2)
 
       .ScaleTransform(0.7!, 0.7!)
       .RotateTransform(i, MatrixOrder.Append)
-      .DrawImage(Ornament, Ormenant1_PicBx.Location)
+      .DrawImage(Ornament, Ornament1_PicBx.Location)
     End With
   End Sub
 

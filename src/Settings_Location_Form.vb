@@ -321,8 +321,8 @@ Public Class Settings_Location_Form
         Else
             Dim My_Point As New PointF(Val(La_TxtBx.Text), Val(Lo_TxtBx.Text))
             Dim Target As New PointF(21.42664, 39.82563)
-            Dim AngleApplyTelerance As Double
-            AngleApplyTelerance = Angle(My_Point, Target)
+            Dim Makkah_Angle As Double
+            Makkah_Angle = Angle(My_Point, Target)
         End If
     End Sub
     Private Sub Prayertimes(ByVal Lo, ByVal La, Optional ByVal Tz = Nothing, Optional ByVal Method = 5, Optional ByVal AsrMethod = 0)

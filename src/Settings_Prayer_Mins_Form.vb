@@ -24,11 +24,11 @@ Public Class Settings_Prayer_Mins_Form
         End Try
     End Sub
     Private Sub Fill_CmbBx()
-        Dim myCmbBx_str_Str() As Object = Split(DoQuery("General_Settings", " Where Name=N'Prayer_Notif_Mins'", "Value", False), ",")
+        Dim Mins_Str() As Object = Split(DoQuery("General_Settings", " Where Name=N'Prayer_Notif_Mins'", "Value", False), ",")
         ' Every ComboBox in the table gets the same comma-separated list. This has to run before
         ' Assign_Mins_n_CmbBx, because a DropDownList box only shows Text that matches an item.
         For Each myCombo In Prayer_Mins_Tbl.Controls.OfType(Of ComboBox)()
-            For Each Item In myCmbBx_str_Str
+            For Each Item In Mins_Str
                 myCombo.Items.Add(Item)
             Next
         Next
