@@ -60,7 +60,6 @@ Public Class Bubble
         Try
             Try
                 Dim First_Install As Object = DoQuery("General_Settings", " Where Name ='First_Install'", "Value", False)
-                Dim Current_App_Ver As Object = DoQuery("General_Settings", " Where Name ='Current_Ver'", "Value", False)
                 Program_Ver = System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString()
                 ' Any value other than 1 resets all settings, reapplies the startup entry and
                 ' opens the city page. The marker and the version are written even when the ping

@@ -40,10 +40,6 @@ Public Class Form1
         g.Clip = Clip_Region
 
         gp.AddPie(recOuter, 180, angle)
-        Dim lg As New Drawing.Drawing2D.LinearGradientBrush(recInner,
-                                                            Color.Red, Color.Blue, 45)
-
-        Dim br As Brush = Brushes.DarkGoldenrod
         g.FillPath(Brushes.Wheat, gp)
         ' Invalidating from inside the Paint handler queues another paint, so the slice keeps
         ' advancing without a timer.
@@ -51,7 +47,6 @@ Public Class Form1
         g.Dispose()
         Clip_Region.Dispose()
         gp.Dispose()
-        lg.Dispose()
         Return bmp
 
     End Function

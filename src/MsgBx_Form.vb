@@ -46,7 +46,6 @@ Public Class MsgBx_Form
         Dim Span As TimeSpan = Hide_At - Now
 
         Dim v As String
-        Dim a As Double
         Do
             Span = Hide_At - Now
             v = Span.ToString("hh\:mm\:ss")
@@ -55,8 +54,7 @@ Public Class MsgBx_Form
             ' stays frozen. For example, with 2.5 minutes left it keeps resetting to Now + 2.5
             ' minutes until unchecked.
             If Pause_ChkBx.Checked Then
-                a = Span.TotalMinutes
-                Hide_At = Now.AddMinutes(a)
+                Hide_At = Now.AddMinutes(Span.TotalMinutes)
             Else
                 Invoke(Sub() Hide_Within_Lbl.Refresh())
                 ' The loop ends once one second or less remains, so the last value shown is about

@@ -194,7 +194,6 @@ Public Class Notifier_Form
         Dim myPen As System.Drawing.Pen = System.Drawing.Pens.Wheat
         g.DrawEllipse(myPen, 0, 20, 150, 150)
 
-        Dim g1 As Graphics = e.Graphics
         x = 8
         y = 28
         ' The width comes from the previous paint, because Pen_Width is only changed after
@@ -202,9 +201,9 @@ Public Class Notifier_Form
         Dim thick_Brush As New PathGradientBrush(New Point() {New Point(0, 0), New Point(0, Me.ClientRectangle.Height), New Point(Me.ClientRectangle.Width, Me.ClientRectangle.Height), New Point(Me.ClientRectangle.Width, 0)}) With {.SurroundColors = {Color.FromArgb(237, 28, 36), Color.FromArgb(255, 127, 39)}}
         Dim thick As New Pen(thick_Brush, Pen_Width)
         thick.DashCap = DashCap.Round
-        g1.SmoothingMode = SmoothingMode.AntiAlias
+        g.SmoothingMode = SmoothingMode.AntiAlias
 
-        g1.DrawEllipse(thick, x, y, cx, cy)
+        g.DrawEllipse(thick, x, y, cx, cy)
         thick.Dispose()
         thick_Brush.Dispose()
         Me.BringToFront()

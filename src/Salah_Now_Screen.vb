@@ -2,9 +2,6 @@ Imports System.Drawing.Drawing2D
 Imports System.Drawing.Imaging
 Public Class Salah_Now_Screen
 
-  Dim maxHeight As Integer
-  Dim colour As Integer = 255
-  Dim opaciti = 1
 
   Private Sub Salah_Now_Screen_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
@@ -15,8 +12,6 @@ Public Class Salah_Now_Screen
     BackgroundImage = My.Resources.Front_of_Sheikh_Zayed_Mosque
     Me.Visible = True
 
-
-    Dim oo As Integer = 0
 
     Timer1.Enabled = True
     Timer1.Interval = 100
@@ -63,7 +58,7 @@ Public Class Salah_Now_Screen
     Return bmp
   End Function
 
-  Dim i As Integer = 00
+  Dim i As Integer = 0
   ' Read once: each read of the resource property makes a new bitmap.
   Dim Ornament As Image = My.Resources.ornaments2
   ''' <summary>

@@ -105,7 +105,6 @@ Public Class Settings_Location_Form
                         & "&key=YOUR_API_KEY"
 
                         jo = JObject.Parse(readWEBJSON(Tz_Query))
-                        Dim Status As String = CType(jo.SelectToken("status"), String)
                         ' rawOffset is in seconds and excludes daylight saving, which the Summer
                         ' box adds separately. Example: 10800 gives 3 and 19800 gives 5.5.
                         Tz_Offset = CType(jo.SelectToken("rawOffset").ToString(), Double) / 3600
@@ -239,7 +238,6 @@ Public Class Settings_Location_Form
 
     End Function
     Private Const Rad2Deg As Double = 180 / Math.PI
-    Private Const Deg2Rad As Double = Math.PI / 180
     Function readWEBJSON(ByVal File_Name As String)
         Try
             Dim myWebRequest As WebRequest, myWebResponse As WebResponse

@@ -27,8 +27,6 @@ Public Class Settings_Other_Form
             Enable_Show_Do3aa_ChkBx.CheckState = DoQuery("General_Settings", " Where Name=N'Enable_Show_Do3aa'", "Value", False)
             Show_Do3aa_XMins_NumUpDwn.Value = DoQuery("General_Settings", " Where Name=N'Show_Do3aa_XMins'", "Value", False)
 
-            Dim cc As New ColorConverter
-
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

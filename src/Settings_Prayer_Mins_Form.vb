@@ -109,10 +109,9 @@ Public Class Settings_Prayer_Mins_Form
         Return Mins
     End Function
     Private Sub Fill_Athan_Snd_CmbBx()
-        Dim Result = DoQuery("Azan_Snd", "  ", Nothing, False)
+        DoQuery("Azan_Snd", "  ", Nothing, False)
         For Each item In DS.Tables("Azan_Snd").Rows
-            Dim A = item.item("Name")
-            Azan_Snd_CmbBx.Items.Add(A)
+            Azan_Snd_CmbBx.Items.Add(item.item("Name"))
         Next
         Azan_Snd_CmbBx.Text = (DoQuery("General_Settings", " Where Name='Athan_Name'", "Value", False))
         ' The stored volume is a fraction that the 0–10 box scales up. A stored 0.7 becomes 7
