@@ -171,7 +171,7 @@ Public Class Settings_Location_Form
             ' The country's single-row result now sits in the Countries table, so Rows(0) below is
             ' that country and its Method becomes the combo index.
             Countries_DGV.CurrentCell = Countries_DGV.Rows(Current_Country_ID - 1).Cells(0)
-            Methods_CmbBx.SelectedIndex = DS.Tables("Countries").Rows("0")("Method")
+            Methods_CmbBx.SelectedIndex = DS.Tables("Countries").Rows(0)("Method")
 
             DoQuery("Cities", " Select City_Name,City_ID,Lo,La ,Tz  From Cities Where Country_Code='" & Sql_Text(Country_Code) & "' ", Nothing, True)
             Cities_DGV.DataSource = DS.Tables("Cities")
@@ -179,13 +179,13 @@ Public Class Settings_Location_Form
             Dim current_City_ID = DoQuery("Cities", " Select City_Name,City_ID,Lo,La ,Tz  From Cities Where Country_Code='" & Sql_Text(Country_Code) & "' And City_Name='" & Sql_Text(City_Name) & "' order by City_Name", "City_ID", True)
             ' Row 0 comes from the name-filtered query just above, not from the full city list
             ' bound to the grid.
-            La_TxtBx.Text = DS.Tables("Cities").Rows("0")("La")
-            Lo_TxtBx.Text = DS.Tables("Cities").Rows("0")("Lo")
+            La_TxtBx.Text = DS.Tables("Cities").Rows(0)("La")
+            Lo_TxtBx.Text = DS.Tables("Cities").Rows(0)("Lo")
             Change_Map(La_TxtBx.Text, Lo_TxtBx.Text)
 
             ' Tz may be stored with a Unicode minus sign. It is replaced by an ASCII hyphen so
             ' that converting the offset to Double accepts negative zones.
-            Offset_TxtBx.Text = Offset_Fn(Replace(DS.Tables("Cities").Rows("0")("Tz"), "−", "-"))
+            Offset_TxtBx.Text = Offset_Fn(Replace(DS.Tables("Cities").Rows(0)("Tz"), "−", "-"))
             ' This is set after the offset on purpose. If the check state actually changes,
             ' CheckedChanged adds or removes the hour. The offset therefore ends as base plus one
             ' exactly when summer time is on. The stored "0" or "1" converts to False or True.

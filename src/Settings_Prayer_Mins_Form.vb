@@ -38,30 +38,30 @@ Public Class Settings_Prayer_Mins_Form
         ' Indexes 0–5 run Fajr, Sunrise, Dhuhr, Asr, Maghrib, Isha, the same order the save
         ' strings are built in. A stored value with fewer than six parts throws, and the Load
         ' handler then skips the steps after this one.
-        Before_Fajr_CmbBx.Text = Before_Str("0")
-        Before_Sunrise_CmbBx.Text = Before_Str("1")
-        Before_Dhuhr_CmbBx.Text = Before_Str("2")
-        Before_Asr_CmbBx.Text = Before_Str("3")
-        Before_Maghrib_CmbBx.Text = Before_Str("4")
-        Before_Isha_CmbBx.Text = Before_Str("5")
+        Before_Fajr_CmbBx.Text = Before_Str(0)
+        Before_Sunrise_CmbBx.Text = Before_Str(1)
+        Before_Dhuhr_CmbBx.Text = Before_Str(2)
+        Before_Asr_CmbBx.Text = Before_Str(3)
+        Before_Maghrib_CmbBx.Text = Before_Str(4)
+        Before_Isha_CmbBx.Text = Before_Str(5)
         Dim After_Str() As String = Split(DoQuery("General_Settings", " Where Name=N'Prayer_Notif_After_Mins'", "Value", False), ",")
-        After_Fajr_CmbBx.Text = After_Str("0")
-        After_Sunrise_CmbBx.Text = After_Str("1")
-        After_Dhuhr_CmbBx.Text = After_Str("2")
-        After_Asr_CmbBx.Text = After_Str("3")
-        After_Maghrib_CmbBx.Text = After_Str("4")
-        After_Isha_CmbBx.Text = After_Str("5")
+        After_Fajr_CmbBx.Text = After_Str(0)
+        After_Sunrise_CmbBx.Text = After_Str(1)
+        After_Dhuhr_CmbBx.Text = After_Str(2)
+        After_Asr_CmbBx.Text = After_Str(3)
+        After_Maghrib_CmbBx.Text = After_Str(4)
+        After_Isha_CmbBx.Text = After_Str(5)
     End Sub
     Private Sub Enable_Notif_At_ChkBx()
         Dim ChkBx_str() As String = Split(DoQuery("General_Settings", " Where Name=N'Prayer_Notif_At_Mins'", "Value", False), ",")
         ' Each part is a CheckState number: 0 is unchecked, 1 checked, 2 indeterminate.
         ' Prayer_Notif_At_Mins_String writes back the same numbers.
-        At_Fajr_ChkBx.CheckState = CInt(ChkBx_str("0"))
-        At_Sunrise_ChkBx.CheckState = CInt(ChkBx_str("1"))
-        At_Dhuhr_ChkBx.CheckState = CInt(ChkBx_str("2"))
-        At_Asr_ChkBx.CheckState = CInt(ChkBx_str("3"))
-        At_Maghrib_ChkBx.CheckState = CInt(ChkBx_str("4"))
-        At_Isha_ChkBx.CheckState = CInt(ChkBx_str("5"))
+        At_Fajr_ChkBx.CheckState = CInt(ChkBx_str(0))
+        At_Sunrise_ChkBx.CheckState = CInt(ChkBx_str(1))
+        At_Dhuhr_ChkBx.CheckState = CInt(ChkBx_str(2))
+        At_Asr_ChkBx.CheckState = CInt(ChkBx_str(3))
+        At_Maghrib_ChkBx.CheckState = CInt(ChkBx_str(4))
+        At_Isha_ChkBx.CheckState = CInt(ChkBx_str(5))
     End Sub
     Private Sub Save()
         'Prayer Before Mins
