@@ -2,7 +2,6 @@ Imports System.Drawing.Drawing2D
 Imports System.Drawing.Imaging
 Public Class Salah_Now_Screen
 
-
   Private Sub Salah_Now_Screen_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
     Location = New Point(0, 0)
